@@ -8,6 +8,7 @@ Module Share_Module
     Private Declare Function GetUserName Lib "advapi32.dll" Alias "GetUserNameA" _
     (ByVal lpBuffer As String, ByRef nSize As Integer) As Integer
     Public getdet(20) As String
+    Public ReportRun As Boolean = False
     Public Enum CellDoubleClickAction
         GetRec
         EditRec
