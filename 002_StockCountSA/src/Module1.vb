@@ -127,7 +127,7 @@ cont1:
                 ' suppresses the progress dialog.
                 If File.Exists(My.Application.Info.DirectoryPath & "\adb\adb.exe") = False Then
                     If FileExists(My.Application.Info.DirectoryPath & "\adb.zip") = True Then
-                        Dim sh As Object = Activator.CreateInstance(Type.GetTypeFromProgID("Shell.Application"))
+                        Dim sh As Object = CreateObject("Shell.Application")
                         System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\adb")
                         Dim dst = sh.NameSpace(My.Application.Info.DirectoryPath & "\adb")
                         Dim ZipFile = sh.NameSpace(My.Application.Info.DirectoryPath & "\adb.zip")
