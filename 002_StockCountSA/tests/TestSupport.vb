@@ -89,7 +89,8 @@ Module TestSupport
                     Messages.Add("flash: " & DirectCast(open, frmFlashBox).Label2.Text)
                     open.Close()
                 ElseIf handlers.Count > 0 AndAlso open.Visible AndAlso open.Modal AndAlso open.GetType() Is handlers.Peek().Key Then
-                    handlers.Dequeue().Value.Invoke(open)
+                    ' Run after this tick, so that the timer goes on answering the windows the handler opens.
+                    open.BeginInvoke(handlers.Dequeue().Value, open)
                 End If
             Next
         End Sub
