@@ -56,11 +56,7 @@ Namespace Global.System.Data.OleDb
             Inner = New SqliteCommand(commandText, connection.Inner)
         End Sub
 
-        Public ReadOnly Property Parameters As SqliteParameterCollection
-            Get
-                Return Inner.Parameters
-            End Get
-        End Property
+        Public ReadOnly Property Parameters As New OleDbParameterCollection(Me)
 
         Public Function ExecuteNonQuery() As Integer
             Return Inner.ExecuteNonQuery()
@@ -69,6 +65,21 @@ Namespace Global.System.Data.OleDb
         Public Sub Dispose() Implements IDisposable.Dispose
             Inner.Dispose()
         End Sub
+    End Class
+
+    Public Class OleDbParameterCollection
+        Private ReadOnly command As OleDbCommand
+
+        Friend Sub New(ByVal command As OleDbCommand)
+            Me.command = command
+        End Sub
+
+        ''' <summary>OleDb binds parameters by position, whatever their names.</summary>
+        Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As SqliteParameter
+            Dim parameter As New SqliteParameter With {.Value = value}
+            command.Inner.Parameters.Add(parameter)
+            Return parameter
+        End Function
     End Class
 
     Public Class OleDbDataAdapter

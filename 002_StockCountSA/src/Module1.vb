@@ -221,7 +221,7 @@ cont1:
     ''' </summary>
     Sub writeConfFile()
         Try
-            FileOpen(1, My.Application.Info.DirectoryPath & "\conf.dat",
+            FileOpen(1, My.Application.Info.DirectoryPath & "\Conf.DAT",
                     OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
             PrintLine(1, dbPath)
             PrintLine(1, dbFileName)

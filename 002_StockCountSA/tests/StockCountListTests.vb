@@ -21,7 +21,7 @@ Public Class StockCountListTests
     End Function
 
     Private Shared Function Barcodes(ByVal list As frmStockCount) As String()
-        Return list.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("barcode").Value)).ToArray()
+        Return GridValues(list.DataGridView1, "barcode")
     End Function
 
     <Fact>
@@ -117,11 +117,6 @@ Public Class StockCountListTests
         Assert.Empty(MainForm.MdiChildren)
     End Sub
 
-    Private Shared Sub DoubleClickRow(ByVal list As frmStockCount, ByVal row As Integer)
-        list.DataGridView1.CurrentCell = list.DataGridView1.Rows(row).Cells(1)
-        list.DataGridView_CellDoubleClick(list.DataGridView1, New DataGridViewCellEventArgs(1, row))
-    End Sub
-
     <Fact>
     Public Sub EditingALineSavesItAndRefreshesTheList()
         Dim list As frmStockCount = OpenList()
@@ -133,7 +128,7 @@ Public Class StockCountListTests
                                                   f.packageQty.Text = "2"
                                                   f.MoreInput.Text = "Dana's note"
                                                   f.cmdOk.PerformClick()
-                                              End Sub).Run(Sub() DoubleClickRow(list, 1))
+                                              End Sub).Run(Sub() DoubleClick(list.DataGridView1, 1))
         Assert.Equal("7290002 Yellow Cheese A2 05/12/2026 10:00:00 3.500 כן", shown)
         Assert.Equal({"flash: הנתונים נשמרו"}, dialogs.Messages)
         Dim saved As DataRow = Query("SELECT * FROM sfira WHERE barcode='7290002'").Rows(0)
@@ -151,7 +146,7 @@ Public Class StockCountListTests
                                                   f.qty.Text = "abc"
                                                   f.cmdOk.PerformClick()
                                                   f.cmdCancel.PerformClick()
-                                              End Sub).Run(Sub() DoubleClickRow(list, 0))
+                                              End Sub).Run(Sub() DoubleClick(list.DataGridView1, 0))
         Assert.Equal({"דוגמה: חסר נתון", "דוגמה: נתון שגוי"}, dialogs.Messages)
         Assert.Equal(24.0, CDbl(Query("SELECT qty FROM sfira WHERE barcode='7290001'").Rows(0)(0)))
     End Sub

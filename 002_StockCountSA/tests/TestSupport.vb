@@ -54,6 +54,16 @@ Module TestSupport
         "('7290002', 'A2', 'P2', 2, 1, 'Yossi', '2026-12-05 00:00:00', '2026-12-05 10:00:00', 1, 1, 3.5, 'note'), " &
         "('7290003', 'B1', 'P3', 3, 2, 'Dana', '2026-12-10 00:00:00', '2026-12-10 11:30:00', 4, 5, 20, '')"}
 
+    ''' <summary>Double-clicks a row of a grid, as the user does.</summary>
+    Sub DoubleClick(ByVal grid As DataGridView, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, row)})
+    End Sub
+
+    Function GridValues(ByVal grid As DataGridView, ByVal column As String) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(column).Value)).ToArray()
+    End Function
+
     ''' <summary>
     ''' Runs an action while a WinForms timer on this thread answers the windows it opens: each
     ''' message box (and flash box) is recorded as "caption: text" and closed; each other modal form
@@ -62,6 +72,8 @@ Module TestSupport
     Class Dialogs
         Public ReadOnly Messages As New List(Of String)
         Private ReadOnly handlers As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+        Private ReadOnly answered As New HashSet(Of Form)
+        Private ReadOnly handled As New HashSet(Of Form)
 
         Public Function Answer(Of T As Form)(ByVal handler As Action(Of T)) As Dialogs
             handlers.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handler(DirectCast(f, T))))
@@ -76,11 +88,16 @@ Module TestSupport
                 action()
             Finally
                 timer.Dispose()
+                ' Closed dialogs are disposed here: Mono's finalizer thread fails on forms.
+                For Each seen As Form In answered.Where(Function(f) Not f.Visible)
+                    seen.Dispose()
+                Next
             End Try
         End Sub
 
         Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
             For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If open.Modal Then answered.Add(open)
                 Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If text IsNot Nothing Then
                     Messages.Add(open.Text & ": " & CStr(text.GetValue(open)))
@@ -88,7 +105,7 @@ Module TestSupport
                 ElseIf TypeOf open Is frmFlashBox Then
                     Messages.Add("flash: " & DirectCast(open, frmFlashBox).Label2.Text)
                     open.Close()
-                ElseIf handlers.Count > 0 AndAlso open.Visible AndAlso open.Modal AndAlso open.GetType() Is handlers.Peek().Key Then
+                ElseIf handlers.Count > 0 AndAlso open.Visible AndAlso open.Modal AndAlso open.GetType() Is handlers.Peek().Key AndAlso handled.Add(open) Then
                     ' Run after this tick, so that the timer goes on answering the windows the handler opens.
                     open.BeginInvoke(handlers.Dequeue().Value, open)
                 End If
