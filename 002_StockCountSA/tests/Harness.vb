@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Runs StockCountSA's Main in this process, started as "mono StockCountSA.Tests.exe" from a copy
 ''' of the program's folder. It writes each message box ("MSG caption: text"), the main window
@@ -16,9 +14,8 @@ Module Harness
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If text IsNot Nothing Then
-                Console.WriteLine("MSG " & open.Text & ": " & CStr(text.GetValue(open)))
+            If MessageBoxText(open) IsNot Nothing Then
+                Console.WriteLine("MSG " & open.Text & ": " & MessageBoxText(open))
                 open.Close()
             ElseIf open Is MainForm AndAlso open.Visible Then
                 DirectCast(sender, Timer).Stop()

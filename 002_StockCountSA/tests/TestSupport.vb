@@ -54,6 +54,12 @@ Module TestSupport
         "('7290002', 'A2', 'P2', 2, 1, 'Yossi', '2026-12-05 00:00:00', '2026-12-05 10:00:00', 1, 1, 3.5, 'note'), " &
         "('7290003', 'B1', 'P3', 3, 2, 'Dana', '2026-12-10 00:00:00', '2026-12-10 11:30:00', 4, 5, 20, '')"}
 
+    ''' <summary>The text of one of Mono's message boxes (a form of its own), or Nothing for any other form.</summary>
+    Function MessageBoxText(ByVal open As Form) As String
+        Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(text Is Nothing, Nothing, CStr(text.GetValue(open)))
+    End Function
+
     ''' <summary>Double-clicks a row of a grid, as the user does.</summary>
     Sub DoubleClick(ByVal grid As DataGridView, ByVal row As Integer)
         grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
@@ -98,9 +104,8 @@ Module TestSupport
         Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
             For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 If open.Modal Then answered.Add(open)
-                Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                If text IsNot Nothing Then
-                    Messages.Add(open.Text & ": " & CStr(text.GetValue(open)))
+                If MessageBoxText(open) IsNot Nothing Then
+                    Messages.Add(open.Text & ": " & MessageBoxText(open))
                     open.Close()
                 ElseIf TypeOf open Is frmFlashBox Then
                     Messages.Add("flash: " & DirectCast(open, frmFlashBox).Label2.Text)

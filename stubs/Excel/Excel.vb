@@ -1,7 +1,7 @@
 ' Stand-in for Excel through its interop assembly (Microsoft.Office.Interop.Excel), for machines
 ' without Excel. It has the types and members that StockCountSA's WriteXls calls: the workbook's
 ' cells, fonts, column formats and widths are kept in memory and SaveAs writes them to a real .xlsx
-' with ClosedXML. Drawn lines are kept as shapes but not written; nothing is shown on screen.
+' with ClosedXML. Drawn lines can be selected but are not written; nothing is shown on screen.
 Imports System.Collections.Generic
 Imports System.Linq
 Imports ClosedXML.Excel
@@ -195,16 +195,13 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Shapes
         Private ReadOnly sheet As Worksheet
-        Friend ReadOnly Lines As New List(Of Shape)
 
         Friend Sub New(ByVal sheet As Worksheet)
             Me.sheet = sheet
         End Sub
 
         Public Function AddLine(ByVal BeginX As Single, ByVal BeginY As Single, ByVal EndX As Single, ByVal EndY As Single) As Shape
-            Dim line As New Shape(sheet.App)
-            Lines.Add(line)
-            Return line
+            Return New Shape(sheet.App)
         End Function
     End Class
 
