@@ -5,7 +5,7 @@ Public Class GetSerialPortNamesTests
 
     <Fact>
     Public Sub WithoutArgumentShowsTheCradleNameAndWritesNothing()
-        Dim run = RunProgram("", OtherDevice, Cradle)
+        Dim run = RunProgram("", {OtherDevice, Cradle})
         Assert.Equal({Caption & vbTab & "USB Serial Port (COM7)"}, run.Messages)
         Assert.Null(ManagerValue(run.Folder, "AutoSeek\COM7", "COMMPORT_NAME"))
         Assert.Null(ManagerValue(run.Folder, "Settings", "SELECTCOMMPORT_NAME"))
@@ -13,7 +13,7 @@ Public Class GetSerialPortNamesTests
 
     <Fact>
     Public Sub FastestSpeedSavesTheManagerSettingsForThePort()
-        Dim run = RunProgram("57600", OtherDevice, Cradle)
+        Dim run = RunProgram("57600", {OtherDevice, Cradle})
         Assert.Equal({Caption & vbTab & "נשמר|COM7 - 57600"}, run.Messages)
         Assert.Equal("0", ManagerValue(run.Folder, "AutoSeek", "AUTODETECTBAUDRATE"))
         Assert.Equal("1", ManagerValue(run.Folder, "AutoSeek", "AUTODETECTPORTABLE"))
@@ -31,7 +31,7 @@ Public Class GetSerialPortNamesTests
 
     <Fact>
     Public Sub OtherSpeedsLeaveTheFastestSpeedFlagOff()
-        Dim run = RunProgram("19200", Cradle)
+        Dim run = RunProgram("19200", {Cradle})
         Assert.Equal({Caption & vbTab & "נשמר|COM7 - 19200"}, run.Messages)
         Assert.Equal("19200", ManagerValue(run.Folder, "AutoSeek\COM7", "FASTESTSPEED"))
         Assert.Equal("0", ManagerValue(run.Folder, "AutoSeek\COM7", "FASTESTSPEED_ENABLE"))
@@ -39,14 +39,15 @@ Public Class GetSerialPortNamesTests
 
     <Fact>
     Public Sub NonNumericArgumentOnlyShowsTheName()
-        Dim run = RunProgram("fast", Cradle)
+        Dim run = RunProgram("fast", {Cradle})
         Assert.Equal({Caption & vbTab & "USB Serial Port (COM7)"}, run.Messages)
         Assert.Null(ManagerValue(run.Folder, "AutoSeek\COM7", "FASTESTSPEED"))
     End Sub
 
+    ''' <summary>The box stays open longer than a manager that ends on its own would live.</summary>
     <Fact>
     Public Sub WithoutCradleSaysNoUsbSerialPortWasFound()
-        Dim run = RunProgram("57600", OtherDevice)
+        Dim run = RunProgram("57600", {OtherDevice}, 5000)
         Assert.Equal({Caption & vbTab & ChrW(1500) + ChrW(1488) + ChrW(32) + ChrW(1504) + ChrW(1502) + ChrW(1510) + ChrW(1488) + "|USB Serial Port"}, run.Messages)
         Assert.Null(ManagerValue(run.Folder, "Settings", "SELECTCOMMPORT_NAME"))
     End Sub

@@ -4,13 +4,13 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Runs GetSerialPortNames' Main in this process, as "mono GetSerialPortNames.Tests.exe [speed]",
 ''' so that Main reads the same command line as the program. Each message box is written to
-''' standard output as caption, tab, text (line breaks as "|") and then closed. Main's End ends
-''' this process.
+''' standard output as caption, tab, text (line breaks as "|") and then closed, on a timer that
+''' ticks every HARNESS_HOLD milliseconds. Main's End ends this process.
 ''' </summary>
 Module Harness
     Sub Main()
         Dim program As Assembly = Assembly.LoadFrom(Environment.GetEnvironmentVariable("HARNESS_TARGET"))
-        Dim closer As New Timer With {.Interval = 100}
+        Dim closer As New Timer With {.Interval = CInt(Environment.GetEnvironmentVariable("HARNESS_HOLD"))}
         AddHandler closer.Tick, AddressOf CloseMessageBoxes
         closer.Start()
         program.EntryPoint.Invoke(Nothing, Nothing)
@@ -28,27 +28,28 @@ Module Harness
 
     ''' <summary>
     ''' Starts the program through this harness in a new folder holding the device list, with the
-    ''' manager stand-in installed there and a registry of its own. Returns the folder and the
-    ''' message boxes shown.
+    ''' manager stand-in installed there and a registry of its own; message boxes are closed on a
+    ''' timer of holdMilliseconds. Returns the folder and the message boxes shown.
     ''' </summary>
-    Function RunProgram(ByVal argument As String, ByVal ParamArray devices() As String) As (Folder As String, Messages As List(Of String))
+    Function RunProgram(ByVal argument As String, ByVal devices() As String, Optional ByVal holdMilliseconds As Integer = 100) As (Folder As String, Messages As List(Of String))
         Dim folder As String = Path.Combine(Path.GetTempPath(), "gspn" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         File.WriteAllLines(Path.Combine(folder, "Win32_PnPEntity.txt"), {"DeviceID" & vbTab & "Description" & vbTab & "Name"}.Concat(devices))
         Dim here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
         Dim root As String = Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", ".."))
         Run(folder, "bash", """" & Path.Combine(root, "stubs", "install-ptcomm.sh") & """ """ & folder & """")
-        Dim output As String = Run(folder, "mono", """" & GetType(Harness).Assembly.Location & """ " & argument)
+        Dim output As String = Run(folder, "mono", """" & GetType(Harness).Assembly.Location & """ " & argument, holdMilliseconds)
         Return (folder, output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).ToList())
     End Function
 
-    Private Function Run(ByVal folder As String, ByVal fileName As String, ByVal arguments As String) As String
+    Private Function Run(ByVal folder As String, ByVal fileName As String, ByVal arguments As String, Optional ByVal holdMilliseconds As Integer = 100) As String
         Dim info As New ProcessStartInfo(fileName, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = folder}
         Dim here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
         info.EnvironmentVariables("HARNESS_TARGET") = Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "src", "bin", "Release", "net48", "GetSerialPortNames.exe"))
         info.EnvironmentVariables("WMI_DATA") = folder
         info.EnvironmentVariables("MONO_REGISTRY_PATH") = Path.Combine(folder, "registry")
         info.EnvironmentVariables("MONO_IOMAP") = "all"
+        info.EnvironmentVariables("HARNESS_HOLD") = CStr(holdMilliseconds)
         Using child As Process = Process.Start(info)
             Dim output As String = child.StandardOutput.ReadToEnd()
             child.WaitForExit(60000)
