@@ -8,4 +8,11 @@ Public Class frmCalendar
             Return True
         End Using
     End Function
+
+    ''' <summary>The calendar takes the size its font needs: the buttons go below it and the form fits both.</summary>
+    Private Sub frmCalendar_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        cmdOk.Top = MonthCalendar1.Bottom + 12
+        cmdCancel.Top = cmdOk.Top
+        ClientSize = New Size(Math.Max(MonthCalendar1.Right, cmdOk.Right) + 12, cmdOk.Bottom + 12)
+    End Sub
 End Class

@@ -86,6 +86,10 @@ Public Class StockCountListTests
         Assert.Equal("ספירת מלאי - חתך", list.l1.Text)
         Assert.Equal({"7290001", "7290003"}, Barcodes(list))
 
+        ' Whether each date dialog shows its whole calendar and both buttons, apart, in its client area.
+        Dim laidOut As New List(Of Boolean)
+        Dim check = Sub(c As frmCalendar) laidOut.Add(c.ClientRectangle.Contains(c.MonthCalendar1.Bounds) AndAlso
+                                                      {c.cmdOk, c.cmdCancel}.All(Function(b) c.ClientRectangle.Contains(b.Bounds) AndAlso Not b.Bounds.IntersectsWith(c.MonthCalendar1.Bounds)))
         dialogs.Answer(Of frmFindCountAdvance)(Sub(f)
                                                     f.cmdCalenerFrom.PerformClick()
                                                     f.cmdCalenerTo.PerformClick()
@@ -97,14 +101,17 @@ Public Class StockCountListTests
                                                     f.RadioButtonAnd.Checked = True
                                                     f.cmdOk.PerformClick()
                                                 End Sub).Answer(Of frmCalendar)(Sub(c)
+                                                                                     check(c)
                                                                                      c.MonthCalendar1.SetDate(#12/2/2026#)
                                                                                      c.cmdOk.PerformClick()
                                                                                  End Sub).Answer(Of frmCalendar)(Sub(c)
+                                                                                                                      check(c)
                                                                                                                       c.MonthCalendar1.SetDate(#12/10/2026#)
                                                                                                                       c.cmdOk.PerformClick()
                                                                                                                   End Sub).Run(Sub() list.cmdFilterAdvanced.PerformClick())
         list = MainForm.MdiChildren.OfType(Of frmStockCount)().Single()
         Assert.Equal({"7290003"}, Barcodes(list))
+        Assert.Equal({True, True}, laidOut)
     End Sub
 
     <Fact>
