@@ -8,6 +8,9 @@ Imports System.Windows.Forms
 ''' ticks every HARNESS_HOLD milliseconds. Main's End ends this process.
 ''' </summary>
 Module Harness
+    ''' <summary>The folder of this assembly, tests/bin/Release/net48.</summary>
+    Private ReadOnly Here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
+
     Sub Main()
         Dim program As Assembly = Assembly.LoadFrom(Environment.GetEnvironmentVariable("HARNESS_TARGET"))
         Dim closer As New Timer With {.Interval = CInt(Environment.GetEnvironmentVariable("HARNESS_HOLD"))}
@@ -35,8 +38,7 @@ Module Harness
         Dim folder As String = Path.Combine(Path.GetTempPath(), "gspn" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         File.WriteAllLines(Path.Combine(folder, "Win32_PnPEntity.txt"), {"DeviceID" & vbTab & "Description" & vbTab & "Name"}.Concat(devices))
-        Dim here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
-        Dim root As String = Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", ".."))
+        Dim root As String = Path.GetFullPath(Path.Combine(Here, "..", "..", "..", "..", ".."))
         Run(folder, "bash", """" & Path.Combine(root, "stubs", "install-ptcomm.sh") & """ """ & folder & """")
         Dim output As String = Run(folder, "mono", """" & GetType(Harness).Assembly.Location & """ " & argument, holdMilliseconds)
         Return (folder, output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).ToList())
@@ -44,8 +46,7 @@ Module Harness
 
     Private Function Run(ByVal folder As String, ByVal fileName As String, ByVal arguments As String, Optional ByVal holdMilliseconds As Integer = 100) As String
         Dim info As New ProcessStartInfo(fileName, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = folder}
-        Dim here As String = Path.GetDirectoryName(GetType(Harness).Assembly.Location)
-        info.EnvironmentVariables("HARNESS_TARGET") = Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "src", "bin", "Release", "net48", "GetSerialPortNames.exe"))
+        info.EnvironmentVariables("HARNESS_TARGET") = Path.GetFullPath(Path.Combine(Here, "..", "..", "..", "..", "src", "bin", "Release", "net48", "GetSerialPortNames.exe"))
         info.EnvironmentVariables("WMI_DATA") = folder
         info.EnvironmentVariables("MONO_REGISTRY_PATH") = Path.Combine(folder, "registry")
         info.EnvironmentVariables("MONO_IOMAP") = "all"

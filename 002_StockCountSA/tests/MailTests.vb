@@ -10,7 +10,7 @@ Public Class MailServer
 
     Public Sub New()
         Directory.CreateDirectory(Home)
-        Dim script As String = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "stubs", "smtp-server.py"))
+        Dim script As String = Path.Combine(StubsFolder, "smtp-server.py")
         server = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Join(" ", script, Home, Port, "mailer", "secret")) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         server.StandardOutput.ReadLine()
         Dim trusted As New X509Certificate2(Path.Combine(Home, "cert.pem"))

@@ -92,7 +92,7 @@ Public Class SendTests
         terminalPath = "./storage/emulated/0/"
         Directory.CreateDirectory(Path.Combine(Folder, "adb"))
         Process.Start(New ProcessStartInfo("ln", "-sfn adb 'adb\'") With {.UseShellExecute = False, .WorkingDirectory = Folder}).WaitForExit()
-        Dim stubs As String = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "stubs", "bin"))
+        Dim stubs As String = Path.Combine(StubsFolder, "bin")
         If Not Environment.GetEnvironmentVariable("PATH").StartsWith(stubs) Then Environment.SetEnvironmentVariable("PATH", stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
         Environment.SetEnvironmentVariable("ADB_TERMINAL", terminal)
         Return terminal

@@ -9,6 +9,8 @@ Imports Mono.Data.Sqlite
 ''' </summary>
 Module TestSupport
     ReadOnly Property Folder As String = Application.StartupPath
+    ''' <summary>The repository's stubs folder, five levels above the program's folder.</summary>
+    ReadOnly Property StubsFolder As String = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "stubs"))
 
     ''' <summary>A new data.mdb from schema.sql and the given rows, and Module1's settings as Main sets them.</summary>
     Sub NewDatabase(ParamArray statements() As String)
