@@ -22,10 +22,11 @@ Module Module1
             Dim commandLine As String
             commandLine = System.Environment.CommandLine()
             Dim index As Integer = 0
-            ' The search starts at the second character and takes the first space after it as the
-            ' end of the program path. For `app.exe 57600` the space is at 8, so the argument is
+            ' The search starts at the second character, or after the closing quote of a quoted
+            ' program path (a folder with a space), and takes the first space after it as the end
+            ' of the program path. For `app.exe 57600` the space is at 8, so the argument is
             ' "57600".
-            index = InStr(2, commandLine, " ")
+            index = InStr(If(Left(commandLine, 1) = """", InStr(2, commandLine, """") + 1, 2), commandLine, " ")
             If index > 0 Then
                 commandLine = Mid(commandLine, index + 1, 100)
                 If commandLine <> "" Then
@@ -176,9 +177,10 @@ Module Module1
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\Settings\" & COMstr, "LOGBUFFERRED", 0, Microsoft.Win32.RegistryValueKind.DWord)
             My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\Settings\" & COMstr, "LOGDISABLE", 1, Microsoft.Win32.RegistryValueKind.DWord)
         Catch ex As Exception
-            ' Errors are caught here and not rethrown, so Main still shows its saved confirmation
-            ' after a failed write.
+            ' A failed write ends the program after its error box, so Main shows no saved
+            ' confirmation.
             MsgBox(ChrW(1492) + ChrW(1514) + ChrW(1511) + ChrW(1500) + ChrW(1492) + ChrW(32) + ChrW(1492) + ChrW(1489) + ChrW(1488) + ChrW(1492) + ChrW(32) + ChrW(1488) + ChrW(1497) + ChrW(1512) + ChrW(1506) + ChrW(1492) + ChrW(58) + ChrW(13) & Err.Description)
+            End
         End Try
     End Sub
 

@@ -38,6 +38,13 @@ Public Class GetSerialPortNamesTests
     End Sub
 
     <Fact>
+    Public Sub SpeedIsReadWhenTheProgramFolderHasASpace()
+        Dim run = RunProgram("57600", {Cradle}, installFolder:="Program Files")
+        Assert.Equal({Caption & vbTab & "נשמר|COM7 - 57600"}, run.Messages)
+        Assert.Equal("57600", ManagerValue(run.Folder, "AutoSeek\COM7", "FASTESTSPEED"))
+    End Sub
+
+    <Fact>
     Public Sub NonNumericArgumentOnlyShowsTheName()
         Dim run = RunProgram("fast", {Cradle})
         Assert.Equal({Caption & vbTab & "USB Serial Port (COM7)"}, run.Messages)

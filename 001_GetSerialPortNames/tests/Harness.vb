@@ -32,15 +32,22 @@ Module Harness
     ''' <summary>
     ''' Starts the program through this harness in a new folder holding the device list, with the
     ''' manager stand-in installed there and a registry of its own; message boxes are closed on a
-    ''' timer of holdMilliseconds. Returns the folder and the message boxes shown.
+    ''' timer of holdMilliseconds; with installFolder, the harness is started from that folder
+    ''' under the new one. Returns the folder and the message boxes shown.
     ''' </summary>
-    Function RunProgram(ByVal argument As String, ByVal devices() As String, Optional ByVal holdMilliseconds As Integer = 100) As (Folder As String, Messages As List(Of String))
+    Function RunProgram(ByVal argument As String, ByVal devices() As String, Optional ByVal holdMilliseconds As Integer = 100, Optional ByVal installFolder As String = Nothing) As (Folder As String, Messages As List(Of String))
         Dim folder As String = Path.Combine(Path.GetTempPath(), "gspn" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         File.WriteAllLines(Path.Combine(folder, "Win32_PnPEntity.txt"), {"DeviceID" & vbTab & "Description" & vbTab & "Name"}.Concat(devices))
         Dim root As String = Path.GetFullPath(Path.Combine(Here, "..", "..", "..", "..", ".."))
         Run(folder, "bash", """" & Path.Combine(root, "stubs", "install-ptcomm.sh") & """ """ & folder & """")
-        Dim output As String = Run(folder, "mono", """" & GetType(Harness).Assembly.Location & """ " & argument, holdMilliseconds)
+        Dim harness As String = GetType(Harness).Assembly.Location
+        If installFolder IsNot Nothing Then
+            Directory.CreateDirectory(Path.Combine(folder, installFolder))
+            harness = Path.Combine(folder, installFolder, Path.GetFileName(harness))
+            File.Copy(GetType(Harness).Assembly.Location, harness)
+        End If
+        Dim output As String = Run(folder, "mono", """" & harness & """ " & argument, holdMilliseconds)
         Return (folder, output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).ToList())
     End Function
 
