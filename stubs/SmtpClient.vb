@@ -43,6 +43,10 @@ Namespace Global.System.Net.Mail
             End If
             mono.Send(message)
         End Sub
+
+        Public Sub Dispose()
+            mono.Dispose()
+        End Sub
     End Class
 
 End Namespace

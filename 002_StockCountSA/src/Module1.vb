@@ -321,7 +321,7 @@ cont1:
                 strwrites.Close()
                 ' A page is flagged only after its file is written. If a write throws, the loop
                 ' stops and the remaining pages stay unsaved for the next call.
-                Dim sql As String = "update SA_Pages set savedToMdb=1 where fileName='" & Replace(dt.Rows(i)("fileName").ToString, "'", "''") & "'"
+                Dim sql As String = "update SA_Pages set savedToMdb=1 where fileName='" & Replace(dt.Rows(i)("fileName").ToString, "'", "''") & "' AND clientID=" & clientID
                 ExecuteData(sql, cnSQLObtanoString)
             Next
             cmd.Dispose()
@@ -413,7 +413,7 @@ cont1:
 
             For i = startColFor To DataGridView1.Columns.Count - 1
                 If DataGridView1.Columns(i).Visible = True Then
-                    ObjSheet.Columns(i).NumberFormat = "@"
+                    ObjSheet.Columns(i + 1 - startColFor).NumberFormat = "@"
                     ObjSheet.Cells(5, i + 1 - startColFor) = DataGridView1.Columns(i).HeaderText
                     ObjSheet.Cells(5, i + 1 - startColFor).Font.Size = 11
                     ObjSheet.Cells(5, i + 1 - startColFor).Font.Bold = True

@@ -32,8 +32,10 @@ Public Class ObtanoSendMail
     ''' enabled) and MailLog.txt.
     ''' </summary>
     Public Sub send_mail(ByVal SubjectStr As String, ByVal BodyStr As String)
+        Dim message As New MailMessage()
+        Dim attachment As System.Net.Mail.Attachment = Nothing
+        Dim smtp As SmtpClient = Nothing
         Try
-            Dim message As New MailMessage()
             message.From = New MailAddress(fromAddress)
             ' toAddress1 is required; an empty value makes Add throw into the Catch.
             message.To.Add(toAddress1)
@@ -45,12 +47,10 @@ Public Class ObtanoSendMail
             If Me.AttachmentFile <> "" Then
                 ' A missing attachment file is skipped and the mail still goes out.
                 If File.Exists(AttachmentFile) Then
-                    Dim attachment As System.Net.Mail.Attachment
                     attachment = New System.Net.Mail.Attachment(AttachmentFile)
                     message.Attachments.Add(attachment)
                 End If
             End If
-            Dim smtp As SmtpClient
             smtp = New Net.Mail.SmtpClient(ServerHost, CInt(ServerPort))
             smtp.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
             If Me.ServerHost <> "www.mailhost.example" Then smtp.UseDefaultCredentials = True
@@ -65,6 +65,11 @@ Public Class ObtanoSendMail
             FileOpen(1, My.Application.Info.DirectoryPath & "\MailLog.txt", OpenMode.Append)
             PrintLine(1, Now & ":  " & ex.Message)
             FileClose(1)
+        Finally
+            ' Disposing the attachment closes its file; the client closes its connection.
+            message.Dispose()
+            If attachment IsNot Nothing Then attachment.Dispose()
+            If smtp IsNot Nothing Then smtp.Dispose()
         End Try
 
 

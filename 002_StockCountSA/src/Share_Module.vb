@@ -24,6 +24,7 @@ Module Share_Module
         mFrmFlashBox.Timer1.Interval = interval '2000
         mFrmFlashBox.Timer1.Enabled = True
         mFrmFlashBox.ShowDialog()
+        mFrmFlashBox.Dispose()
     End Sub
 
     Sub MyFlashBox1(ByVal str As String, ByVal CountStr As String, Optional ByVal interval As Integer = 2000)
@@ -33,14 +34,15 @@ Module Share_Module
         mFrmFlashBox.Timer1.Interval = interval '2000
         mFrmFlashBox.Timer1.Enabled = True
         mFrmFlashBox.ShowDialog()
+        mFrmFlashBox.Dispose()
     End Sub
 
     Function ExecuteData(ByRef STR As String, Optional ByVal TempCnString As String = "") As Boolean
+        Dim cn As New OleDbConnection
         Try
             If TempCnString = "" Then
                 TempCnString = Share_Module.cnString
             End If
-            Dim cn As New OleDbConnection
             cn = New OleDbConnection(TempCnString)
             cn.Open()
             Dim cmd As New OleDbCommand(STR, cn)
@@ -50,6 +52,8 @@ Module Share_Module
         Catch ex As Exception
             ExecuteData = False
             Share_Module.CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Function
     Function FileExists(ByRef FileName As String) As Boolean
@@ -232,7 +236,8 @@ L0:
         Dim printerObj As ManagementObject = Nothing
         Dim uriPath As String = String.Empty
 
-        uriPath = "win32_printer.DeviceId='" & printerDevice & "'"
+        ' Backslashes and quotes in the name are escaped for the WMI object path.
+        uriPath = "win32_printer.DeviceId='" & Replace(Replace(printerDevice, "\", "\\"), "'", "\'") & "'"
         printerObj = New ManagementObject(uriPath)
 
         outParams = printerObj.InvokeMethod("SetDefaultPrinter", inParams, Nothing)
@@ -381,7 +386,7 @@ L0:
         For i = 1 To Len(val)
             s = Mid(val, i, 1)
             ss = Mid(val, i + 1, 1)
-            If s = Chr(10) And ss = Chr(13) Then 'last word in sentence
+            If s = Chr(13) And ss = Chr(10) Then 'last word in sentence
                 If Len(ret1) = 0 Then
                     ret1 = invert(w) & ret2
                 Else
@@ -390,11 +395,12 @@ L0:
                     Else
                         ret1 = ret1 & Chr(13) & invert(w) & cutEndSpaceLeft(ret2)
                         ret3 = invert(w) & ret2
-                        ret2 = ""
-                        w = ""
-                        i = i + 1
                     End If
                 End If
+                ' The next line starts empty, after the line feed.
+                ret2 = ""
+                w = ""
+                i = i + 1
             Else
                 If s <> " " Then
                     w = w & s

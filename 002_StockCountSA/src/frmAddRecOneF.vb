@@ -25,9 +25,12 @@ Friend Class frmAddRecOneF
 
             If Isnum Then
                 ' Numeric mode puts the text into the SQL unquoted, so any non-numeric text is
-                ' replaced by 0 first. Keystrokes are filtered, but pasted text such as "12a" can
-                ' still get through.
-                If Not IsNumeric(txtVal.Text) Then txtVal.Text = "0"
+                ' refused. Keystrokes are filtered, but pasted text such as "12a" can still get
+                ' through.
+                If Not IsNumeric(txtVal.Text) Then
+                    CMsgBox("נתון שגוי")
+                    Exit Sub
+                End If
                 SqlC = "SELECT * FROM " & tblName & "  WHERE " & filedName & "=" & txtVal.Text
 
             Else

@@ -75,27 +75,32 @@ Public Class frmAddRecTwoF
         Dim ds3rd As New DataSet
 
         cn3rd.ConnectionString = cnString
-        cn3rd.Open()
+        Try
+            cn3rd.Open()
 
-        ' The whole table is loaded so OleDbCommandBuilder can derive the INSERT command from this
-        ' SELECT. The builder must exist before da.Update runs.
-        Dim strSQL As String = "SELECT * FROM " & tblName
-        Dim da As New OleDbDataAdapter(strSQL, cn3rd)
+            ' The whole table is loaded so OleDbCommandBuilder can derive the INSERT command from
+            ' this SELECT. The builder must exist before da.Update runs.
+            Dim strSQL As String = "SELECT * FROM " & tblName
+            Dim da As New OleDbDataAdapter(strSQL, cn3rd)
 
-        da.Fill(ds3rd, tblName)
-        Dim cb As New OleDbCommandBuilder(da)
+            da.Fill(ds3rd, tblName)
+            Dim cb As New OleDbCommandBuilder(da)
 
-        Dim nr As DataRow = ds3rd.Tables(tblName).NewRow
+            Dim nr As DataRow = ds3rd.Tables(tblName).NewRow
 
-        ' Both values are stored as text. Their length is capped by the text boxes: 20 characters
-        ' for f1 and 10 for f2.
-        nr.Item(filed1) = f1.Text
-        nr.Item(filed2) = f2.Text
+            ' Both values are stored as text. Their length is capped by the text boxes: 20
+            ' characters for f1 and 10 for f2.
+            nr.Item(filed1) = f1.Text
+            nr.Item(filed2) = f2.Text
 
-        ds3rd.Tables(tblName).Rows.Add(nr)
-        da.Update(ds3rd, tblName)
-
-        cn3rd.Close()
+            ds3rd.Tables(tblName).Rows.Add(nr)
+            da.Update(ds3rd, tblName)
+        Catch ex As Exception
+            CMsgBox("התקלה הבאה אירעה" & vbNewLine & ex.Message)
+            Exit Sub
+        Finally
+            cn3rd.Close()
+        End Try
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         MyFlashBox("הנתונים נשמרו", 2000)

@@ -168,7 +168,8 @@ Public Class frmEditStockCount
 
             Dim mylocation As Integer = InStr(sender.Text, ".")
             If mylocation > 0 Then
-                If Len(Mid(sender.Text, mylocation + 1)) >= 2 Then e.Handled = True
+                ' Two decimals are the limit only for a digit typed after the point.
+                If Len(Mid(sender.Text, mylocation + 1)) >= 2 And sender.SelectionStart >= mylocation Then e.Handled = True
             Else
                 If Len(sender.Text) >= 6 Then e.Handled = True
             End If

@@ -80,6 +80,8 @@ Friend Class frmGridOneF
     End Sub
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Try
+            ' A double-click on a column header (row -1) chooses no row.
+            If e.RowIndex < 0 Then Exit Sub
             If GridAction = Share_Module.CellDoubleClickAction.EditRec Then
                 Dim edt = New frmEditRec
                 edt.IsnumNUM = Isnum

@@ -133,6 +133,8 @@ Friend Class frmGridTwoF
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Try
+            ' A double-click on a column header (row -1) chooses no row.
+            If e.RowIndex < 0 Then Exit Sub
             If GridAction = CellDoubleClickAction.EditRec Then
                 Dim frmEditRec_loc As New frmEditRec
                 frmEditRec_loc.FrmCnString = FrmCnString

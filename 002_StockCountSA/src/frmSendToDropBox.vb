@@ -16,6 +16,7 @@ Public Class frmSendToDropBox
     ''' been shown.
     ''' </summary>
     Function makeFileClock(ByVal fileName As String) As Long
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             If StartupPath = "" Then Exit Function
             Me.Cursor = Cursors.WaitCursor
@@ -26,7 +27,7 @@ Public Class frmSendToDropBox
                 ' 0.
                 File.Move(StartupPath & "\" & fileName, StartupPath & "\gb\Q" & Format(Now, "ddMMyyHHmmss") & fileName)
             End If
-            Dim objWriter As New System.IO.StreamWriter(StartupPath & "\" & fileName, False, System.Text.Encoding.UTF8)
+            objWriter = New System.IO.StreamWriter(StartupPath & "\" & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
             Dim cmd As New OleDbDataAdapter("select * from clock", cnString)
             Dim Dset As New DataSet
@@ -79,11 +80,13 @@ Public Class frmSendToDropBox
             Return cnt
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If objWriter IsNot Nothing Then objWriter.Close()
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
             Return 0
         End Try
     End Function
     Function makeFileItems(ByVal fileName As String) As Long
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             If StartupPath = "" Then Exit Function
             Dim sPath As String = ""
@@ -94,7 +97,7 @@ Public Class frmSendToDropBox
             If File.Exists(StartupPath & "\" & sPath & fileName) Then
                 File.Move(StartupPath & "\" & sPath & fileName, StartupPath & "\gb\Q" & Format(Now, "ddMMyyHHmmss") & fileName)
             End If
-            Dim objWriter As New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
+            objWriter = New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
             Dim cmd As New OleDbDataAdapter("select * from items", cnString)
             Dim Dset As New DataSet
@@ -117,12 +120,12 @@ Public Class frmSendToDropBox
                     ' Quotes in the name are dropped here rather than escaped, unlike the other
                     ' text fields.
                     fld = fld & """pName"":" & """" & Replace(Replace(Dset.Tables(0).Rows(i)("name").ToString, "\", ""), """", "") & ""","
-                    ' The numeric fields are written without quotes, so the column text lands in
-                    ' the JSON exactly as ToString gives it.
-                    fld = fld & """costPrice"":" & Replace(Replace(Dset.Tables(0).Rows(i)("cost_price").ToString, "\", ""), """", "") & ","
-                    fld = fld & """sellPrice"":" & Replace(Replace(Dset.Tables(0).Rows(i)("price").ToString, "\", ""), """", "") & ","
-                    fld = fld & """unitQty"":" & Replace(Replace(Dset.Tables(0).Rows(i)("UnitQty").ToString, "\", ""), """", "") & ","
-                    fld = fld & """unitPrice"":" & Replace(Replace(Dset.Tables(0).Rows(i)("UnitPrice").ToString, "\", ""), """", "") & ","
+                    ' The numeric fields are written without quotes, through Val, so an empty value
+                    ' goes out as 0.
+                    fld = fld & """costPrice"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("cost_price").ToString), "\", ""), """", "") & ","
+                    fld = fld & """sellPrice"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("price").ToString), "\", ""), """", "") & ","
+                    fld = fld & """unitQty"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("UnitQty").ToString), "\", ""), """", "") & ","
+                    fld = fld & """unitPrice"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("UnitPrice").ToString), "\", ""), """", "") & ","
                     fld = fld & """productID"":" & cnt & ","
                     ' CBool throws on a DBNull value, which sends the whole export to the Catch.
                     ' The flag goes out as the string "1" or "0", not as a JSON boolean.
@@ -152,11 +155,13 @@ Public Class frmSendToDropBox
             Return cnt
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If objWriter IsNot Nothing Then objWriter.Close()
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
-            Return 0
+            Return -1
         End Try
     End Function
     Function makeFileEmployees(ByVal fileName As String) As Long
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             If StartupPath = "" Then Exit Function
             Dim sPath As String = ""
@@ -165,7 +170,7 @@ Public Class frmSendToDropBox
             If File.Exists(StartupPath & "\" & sPath & fileName) Then
                 File.Move(StartupPath & "\" & sPath & fileName, StartupPath & "\gb\Q" & Format(Now, "ddMMyyHHmmss") & fileName)
             End If
-            Dim objWriter As New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
+            objWriter = New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
             Dim cmd As New OleDbDataAdapter("select * from employees", cnString)
             Dim Dset As New DataSet
@@ -204,11 +209,13 @@ Public Class frmSendToDropBox
             Return cnt
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If objWriter IsNot Nothing Then objWriter.Close()
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
-            Return 0
+            Return -1
         End Try
     End Function
     Function makeFileWH(ByVal fileName As String) As Long
+        Dim objWriter As System.IO.StreamWriter = Nothing
         Try
             If StartupPath = "" Then Exit Function
             Dim sPath As String = ""
@@ -217,7 +224,7 @@ Public Class frmSendToDropBox
             If File.Exists(StartupPath & "\" & sPath & fileName) Then
                 File.Move(StartupPath & "\" & sPath & fileName, StartupPath & "\gb\Q" & Format(Now, "ddMMyyHHmmss") & fileName)
             End If
-            Dim objWriter As New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
+            objWriter = New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
             Dim cmd As New OleDbDataAdapter("select * from itur", cnString)
             Dim Dset As New DataSet
@@ -259,8 +266,9 @@ Public Class frmSendToDropBox
             Return cnt
         Catch ex As Exception
             Me.Cursor = Cursors.Default
+            If objWriter IsNot Nothing Then objWriter.Close()
             CMsgBox("התקלה הבאה אירעה" & vbCrLf & ex.Message)
-            Return 0
+            Return -1
         End Try
     End Function
 
@@ -271,8 +279,8 @@ Public Class frmSendToDropBox
             ' Employees is the fallback when neither other option is checked.
             If RadioItems.Checked Then
                 fileName = "productsSA.txt"
-                ' On failure, the makeFile functions show their own message and return 0. Sending
-                ' still goes ahead, and the "no data" message below is based only on cnt.
+                ' On failure, the makeFile functions show their own message and return -1, and
+                ' nothing is sent. The "no data" message below is based only on cnt.
                 cnt = makeFileItems(fileName)
             ElseIf RadioWH.Checked Then
                 fileName = "locationsSA.txt"
@@ -281,6 +289,7 @@ Public Class frmSendToDropBox
                 fileName = "EmployeesSA.txt"
                 cnt = makeFileEmployees(fileName)
             End If
+            If cnt < 0 Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
             Dim cmd As New OleDbDataAdapter("select * from ptList", cnString)
             Dim Dset As New DataSet
@@ -306,11 +315,10 @@ Public Class frmSendToDropBox
                     p.StartInfo = pInfo
                     p.Start()
                     ' The process must exit before its output is read. Success is judged only by
-                    ' the word "error" in standard output; standard error is redirected but never
-                    ' read.
+                    ' the word "error" in standard output or standard error, where adb reports it.
                     p.WaitForExit()
                     Dim res As String
-                    res = p.StandardOutput.ReadToEnd()
+                    res = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
                     If Not res Is Nothing Then
                         If InStr(res, "error") > 0 Then
                             If InStr(res, "no devices/emulators found") > 0 Then
@@ -320,6 +328,8 @@ Public Class frmSendToDropBox
                             End If
                             ' An adb error stops the whole send here, including any ptList rows
                             ' not yet pushed.
+                            p.Dispose()
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         Else
                             IMsgBox("נשלח")
@@ -362,7 +372,7 @@ Public Class frmSendToDropBox
                         p.Start()
                         p.WaitForExit()
                         Dim res As String
-                        res = p.StandardOutput.ReadToEnd()
+                        res = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
                         If Not res Is Nothing Then
                             If InStr(res, "error") > 0 Then
                                 If InStr(res, "no devices/emulators found") > 0 Then
@@ -370,6 +380,8 @@ Public Class frmSendToDropBox
                                 Else
                                     CMsgBox("התקלה הבאה אירעה" & vbCrLf & res)
                                 End If
+                                p.Dispose()
+                                Me.Cursor = Cursors.Default
                                 Exit Sub
                             Else
                                 IMsgBox("נשלח")

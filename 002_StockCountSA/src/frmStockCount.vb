@@ -77,6 +77,8 @@ Friend Class frmStockCount
             lblSumQty.Text = "סה""כ משקל " & Format(CDbl(sumQty), "#,#0.00")
         Catch ex As Exception
             lastSqlStr = ""
+            PanelWait.Visible = False
+            DataGridView1.Visible = True
             Me.Cursor = Cursors.Default
             CMsgBox("התקלה הבאה אירעה" + vbCrLf + ex.Message)
         End Try
@@ -86,7 +88,7 @@ Friend Class frmStockCount
         Try
             sumQty = 0
             For i As Integer = 0 To DataGridView1.RowCount - 1
-                sumQty = sumQty + DataGridView1.Rows.Item(i).Cells("Qty").Value
+                If Not IsDBNull(DataGridView1.Rows.Item(i).Cells("Qty").Value) Then sumQty = sumQty + DataGridView1.Rows.Item(i).Cells("Qty").Value
             Next
         Catch ex As Exception
         End Try
@@ -99,6 +101,8 @@ Friend Class frmStockCount
     End Sub
     Public Sub DataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         Try
+            ' A double-click on a column header (row -1) chooses no row.
+            If e.RowIndex < 0 Then Exit Sub
             If GridAction = CellDoubleClickAction.GetRec Then
                 getdet(0) = DataGridView1.CurrentRow.Cells("ID").Value
                 getdet(1) = DataGridView1.CurrentRow.Cells("barcode").Value
@@ -148,7 +152,7 @@ Friend Class frmStockCount
                 Else
                     DataGridView1.Sort(DataGridView1.Columns(columnIndex), System.ComponentModel.ListSortDirection.Ascending)
                 End If
-                DataGridView1.CurrentCell = DataGridView1.Rows(crrRowIndex).Cells(1)
+                If crrRowIndex < DataGridView1.Rows.Count Then DataGridView1.CurrentCell = DataGridView1.Rows(crrRowIndex).Cells(1)
             End If
             sumQtyPrice()
             lblSumQty.Text = "סה""כ כמות " & Format(CDbl(sumQty), "#,#0.00")

@@ -75,6 +75,32 @@ Public Class LookupTableTests
     End Sub
 
     <Fact>
+    Public Sub ALocationTheDatabaseRefusesIsReported()
+        Execute(Path.Combine(Folder, "data.mdb"), "CREATE TRIGGER itur_name BEFORE INSERT ON itur WHEN NEW.iturname = '' BEGIN SELECT RAISE(ABORT, 'iturname is required'); END")
+        Dim stillOpen As Boolean
+        Dim unhandled As Exception = Nothing
+        dialogs.Answer(Of frmGridTwoF)(Sub(g)
+                                            g.cmdAdd.PerformClick()
+                                            g.cmdUp.PerformClick()
+                                        End Sub)
+        dialogs.Answer(Of frmAddRecTwoF)(Sub(a)
+                                              a.f1.Text = "C1"
+                                              Try
+                                                  a.cmdOk.PerformClick()
+                                              Catch ex As Exception
+                                                  unhandled = ex
+                                              End Try
+                                              stillOpen = a.Visible
+                                              a.cmdCancel.PerformClick()
+                                          End Sub)
+        dialogs.Run(Sub() MainForm.mnuLocations.PerformClick())
+        Assert.Null(unhandled)
+        Assert.Contains("iturname is required", dialogs.Messages.Single())
+        Assert.True(stillOpen)
+        Assert.Equal({"A1", "B1"}, Column("SELECT iturnum FROM itur ORDER BY iturnum"))
+    End Sub
+
+    <Fact>
     Public Sub LocationsAreAddedEditedAndFiltered()
         Dim rows() As String = Nothing
         Dim filtered() As String = Nothing

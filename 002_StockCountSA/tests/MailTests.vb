@@ -62,6 +62,8 @@ Public Class MailTests
         Assert.Contains("The count is attached.", message)
         Assert.Contains("count.csv", message)
         Assert.Contains(Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("7290001,24")), message)
+        ' The attachment file is released after the send, so the sheet can be written again.
+        IO.File.WriteAllText(attachment, "7290001,25")
     End Sub
 
     <Fact>

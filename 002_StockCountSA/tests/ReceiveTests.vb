@@ -1,6 +1,6 @@
 Public Class ReceiveTests
     Private Const Pages As String = "INSERT INTO SA_Pages (clientID, fileName, fileData, savedToMdb) VALUES " &
-        "(5, 'page1.txt', 'first page', 0), (5, 'page2.txt', 'second page', 0), (6, 'other.txt', 'other client', 0), " &
+        "(5, 'page1.txt', 'first page', 0), (5, 'page2.txt', 'second page', 0), (6, 'other.txt', 'other client', 0), (6, 'page1.txt', 'other client', 0), " &
         "(5, 'old.txt', 'saved before', 1), (5, '../climb.txt', 'outside', 0)"
 
     Private Shared Sub ReceiveFromTheMenu()
@@ -18,7 +18,7 @@ Public Class ReceiveTests
         Assert.Equal("second page" & Environment.NewLine, IO.File.ReadAllText(Path.Combine(DropBoxPath, "page2.txt")))
         Assert.False(IO.File.Exists(Path.Combine(Folder, "climb.txt")))
         Dim saved As DataTable = Query("SELECT fileName || ':' || savedToMdb FROM SA_Pages ORDER BY ID", pages)
-        Assert.Equal({"page1.txt:1", "page2.txt:1", "other.txt:0", "old.txt:1", "../climb.txt:0"}, saved.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal({"page1.txt:1", "page2.txt:1", "other.txt:0", "page1.txt:0", "old.txt:1", "../climb.txt:0"}, saved.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
     End Sub
 
     <Fact>

@@ -5,7 +5,7 @@ Public Class SendTests
 
     Private ReadOnly dialogs As New Dialogs
     Private Const Items As String = "INSERT INTO items (barcode, makat, name, cost_price, price, UnitQty, UnitPrice, MoreInputItem, UnitOfM) VALUES " &
-        "('7290001', 'M-100', 'Milk ""1L""', 3.5, 5.9, 1, 5.9, 0, 'unit'), ('7290002', 'M-200', 'Cheese', 30, 45, 2, 22.5, 1, 'kg')"
+        "('7290001', 'M-100', 'Milk ""1L""', 3.5, 5.9, 1, 5.9, 0, 'unit'), ('7290002', 'M-200', 'Cheese', NULL, 45, 2, 22.5, 1, 'kg')"
 
     Public Sub New()
         For Each old As String In Directory.GetFiles(Folder, "*SA.txt")
@@ -45,7 +45,7 @@ Public Class SendTests
         Assert.Equal({"דוגמה: נשלחו 2 שורות" & vbCrLf & "ל-1 מסופונים"}, Send(Sub(f) f.RadioItems.Checked = True))
         Dim sent As JArray = Json(DropBoxPath, "productsSA.txt")
         Assert.Equal("{""barcode"":""7290001"",""makat"":""M-100"",""pName"":""Milk 1L"",""costPrice"":3.5,""sellPrice"":5.9,""unitQty"":1,""unitPrice"":5.9,""productID"":1,""serial"":""0"",""uom"":""unit""}", sent(0).ToString(Newtonsoft.Json.Formatting.None))
-        Assert.Equal({"Cheese", "1", "2"}, {sent(1)("pName").ToString(), sent(1)("serial").ToString(), sent(1)("productID").ToString()})
+        Assert.Equal({"Cheese", "0", "1", "2"}, {sent(1)("pName").ToString(), sent(1)("costPrice").ToString(), sent(1)("serial").ToString(), sent(1)("productID").ToString()})
         Assert.False(IO.File.Exists(Path.Combine(Folder, "productsSA.txt")))
         Threading.Thread.Sleep(1100)
         Send(Sub(f) f.RadioItems.Checked = True)
@@ -69,6 +69,14 @@ Public Class SendTests
         NewDatabase()
         Assert.Equal({"דוגמה: אין נתונים לשליחה"}, Send(Sub(f) f.RadioButtonEmployees.Checked = True))
         Assert.Equal("[]", IO.File.ReadAllText(Path.Combine(DropBoxPath, "EmployeesSA.txt")).Trim())
+    End Sub
+
+    <Fact>
+    Public Sub AFileThatFailsToBuildIsNotSent()
+        NewDatabase("DROP TABLE employees")
+        Dim messages As List(Of String) = Send(Sub(f) f.RadioButtonEmployees.Checked = True)
+        Assert.StartsWith("דוגמה: התקלה הבאה אירעה", messages.Single())
+        Assert.False(IO.File.Exists(Path.Combine(DropBoxPath, "EmployeesSA.txt")))
     End Sub
 
     <Fact>

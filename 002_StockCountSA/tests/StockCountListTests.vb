@@ -183,6 +183,25 @@ Public Class StockCountListTests
     End Sub
 
     <Fact>
+    Public Sub ExportWithTheFirstColumnFormatsTheColumnsItWrites()
+        If IO.File.Exists(Path.Combine(Folder, "first.xlsx")) Then IO.File.Delete(Path.Combine(Folder, "first.xlsx"))
+        Dim list As frmStockCount = OpenList()
+        WriteXls(list.DataGridView1, list, True, False, 0, "first", Folder)
+        Using book As New XLWorkbook(Path.Combine(Folder, "first.xlsx"))
+            Assert.Equal({"דף", "@"}, {book.Worksheet(1).Cell("O5").GetString(), book.Worksheet(1).Column("O").Style.NumberFormat.Format})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFailedQueryIsReportedAndTheGridShownAgain()
+        Dim list As frmStockCount = OpenList()
+        dialogs.Run(Sub() list.DataBind("SELECT * FROM NoSuchTable"))
+        Assert.StartsWith("דוגמה: התקלה הבאה אירעה", dialogs.Messages.Single())
+        Assert.False(list.PanelWait.Visible)
+        Assert.True(list.DataGridView1.Visible)
+    End Sub
+
+    <Fact>
     Public Sub ExportOfAnEmptyListSaysThereAreNoRows()
         Dim list As frmStockCount = OpenList()
         dialogs.Answer(Of frmFindProduct)(Sub(f)
