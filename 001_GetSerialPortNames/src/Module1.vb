@@ -1,5 +1,4 @@
 Imports System.Management
-Imports System.Management.ManagementObject
 Imports System.Collections.Specialized
 Imports Microsoft.Win32
 
@@ -19,14 +18,12 @@ Module Module1
             Dim showNameOnly As Boolean = True
             Dim speed As Long = 19200
             Dim fastest As Integer = 0
-            Dim commandLine As String
-            commandLine = System.Environment.CommandLine()
-            Dim index As Integer = 0
+            Dim commandLine As String = Environment.CommandLine
             ' The search starts at the second character, or after the closing quote of a quoted
             ' program path (a folder with a space), and takes the first space after it as the end
             ' of the program path. For `app.exe 57600` the space is at 8, so the argument is
             ' "57600".
-            index = InStr(If(Left(commandLine, 1) = """", InStr(2, commandLine, """") + 1, 2), commandLine, " ")
+            Dim index As Integer = InStr(If(Left(commandLine, 1) = """", InStr(2, commandLine, """") + 1, 2), commandLine, " ")
             If index > 0 Then
                 commandLine = Mid(commandLine, index + 1, 100)
                 If commandLine <> "" Then
@@ -43,8 +40,7 @@ Module Module1
                 fastest = 1
             End If
 
-            Dim PTComm As Process
-            PTComm = Nothing
+            Dim PTComm As Process = Nothing
             If IO.File.Exists("c:\PtComm\PtComm.exe") = True Then
                 PTComm = Process.Start("c:\PtComm\PtComm.exe")
                 ' Blocks for at most one second. The manager keeps running afterwards and is
@@ -54,50 +50,48 @@ Module Module1
             End If
 
 
-            Dim searcher As New Management.ManagementObjectSearcher("SELECT * FROM Win32_PnPEntity")
+            Dim searcher As New ManagementObjectSearcher("SELECT * FROM Win32_PnPEntity")
 
-            Dim collection As ManagementObjectCollection
-            collection = searcher.Get()
+            Dim collection As ManagementObjectCollection = searcher.Get()
 
-            Dim otherName As String
+            Dim portName As String
 
             Dim vSerialPorts As New StringCollection
 
-            Dim comadded As Boolean
-            comadded = False
+            Dim comadded As Boolean = False
             For Each queryObj As ManagementObject In collection
-                vSerialPorts.Add(CType(queryObj.Properties("DeviceID").Value, String))
+                vSerialPorts.Add(queryObj.Properties("DeviceID").Value)
                 ' InStr compares case-sensitively here. Because of the Exit For below, only the
                 ' first matching device is used even if several cradles are attached.
-                If InStr(CType(queryObj.Properties("Description").Value, String), "USB Serial Port") > 0 Then
+                If InStr(queryObj.Properties("Description").Value, "USB Serial Port") > 0 Then
                     comadded = True
                     ' A device with no Name makes ToString throw, which goes to the outer Catch.
-                    otherName = queryObj.Properties("Name").Value.ToString
+                    portName = queryObj.Properties("Name").Value.ToString
 
                     If showNameOnly Then
                         If PTComm IsNot Nothing Then
                             PTComm.CloseMainWindow()
                         End If
-                        MsgBox(otherName, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, ChrW(1497) + ChrW(1506) + ChrW(1508))
+                        MsgBox(portName, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, ChrW(1497) + ChrW(1506) + ChrW(1508))
                         Exit For
                     End If
 
-                    If InStr(otherName, "COM") > 0 Then
+                    If InStr(portName, "COM") > 0 Then
 
                         ' Keeps up to 10 characters from "COM" and then drops the last one. For
                         ' "USB Serial Port (COM12)" this gives "COM12)" and then "COM12". It
                         ' relies on one closing character following the number.
-                        otherName = Mid(otherName, InStr(otherName, "COM"), 10)
-                        otherName = Mid(otherName, 1, Len(otherName) - 1)
+                        portName = Mid(portName, InStr(portName, "COM"), 10)
+                        portName = Mid(portName, 1, Len(portName) - 1)
 
                         If IO.File.Exists("c:\PtComm\PtComm.exe") = True Then
                             ' GetValue returns Nothing for a missing key, and VB compares Nothing
                             ' equal to "", so the subkey is created when absent. OpenSubKey
                             ' returns Nothing if the parent key is missing, and CreateSubKey then
                             ' throws.
-                            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\AutoSeek\" & otherName, "(Default)", Nothing) = "" Then
+                            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\AutoSeek\" & portName, "(Default)", Nothing) = "" Then
                                 Dim regkey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Unitech America Inc.\PTComm Manager\AutoSeek", True)
-                                regkey.CreateSubKey(otherName)
+                                regkey.CreateSubKey(portName)
                             End If
 
                             If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\Portables", "(Default)", Nothing) = "" Then
@@ -106,16 +100,16 @@ Module Module1
                             End If
 
 
-                            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\Settings\" & otherName, "(Default)", Nothing) = "" Then
+                            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Unitech America Inc.\PTComm Manager\Settings\" & portName, "(Default)", Nothing) = "" Then
                                 Dim regkey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\Unitech America Inc.\PTComm Manager\Settings\", True)
-                                regkey.CreateSubKey(otherName)
+                                regkey.CreateSubKey(portName)
                             End If
                             ' Reached only when the name contains "COM" and the manager executable
                             ' exists. Otherwise nothing is written and no message appears, because
                             ' comadded is already True.
-                            SetPTCommManagerRegistry(otherName, speed, fastest)
+                            SetPTCommManagerRegistry(portName, speed, fastest)
                             If Not showNameOnly Then
-                                MsgBox("נשמר" & ChrW(13) & ChrW(10) & otherName & " - " & speed, MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, ChrW(1497) + ChrW(1506) + ChrW(1508))
+                                MsgBox("נשמר" & ChrW(13) & ChrW(10) & portName & " - " & speed, MsgBoxStyle.MsgBoxRight + MsgBoxStyle.Information + MsgBoxStyle.MsgBoxRtlReading, ChrW(1497) + ChrW(1506) + ChrW(1508))
                             Else
                                 PTComm.CloseMainWindow()
                             End If
