@@ -59,11 +59,11 @@ Module Module1
             col2poss = ""
             col3poss = ""
 
-            If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\\gb") = False Then
+            If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\gb") = False Then
                 System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\gb")
             End If
 
-            If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\\SFIRA") = False Then
+            If System.IO.Directory.Exists(My.Application.Info.DirectoryPath & "\SFIRA") = False Then
                 System.IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\SFIRA")
             End If
 
@@ -102,18 +102,16 @@ cont1:
                 If terminalPath = "" Then terminalPath = "./storage/emulated/0/"
                 ' tconf1.dat overrides the database location from Conf.DAT and supplies act.
                 If File.Exists(My.Application.Info.DirectoryPath & "\tconf1.dat") Then
-                    Dim fr12 As StreamReader
-
-                    fr12 = File.OpenText(Application.StartupPath & "\tconf1.dat")
+                    Dim reader As StreamReader = File.OpenText(Application.StartupPath & "\tconf1.dat")
                     Try
-                        dbPath = fr12.ReadLine
-                        dbFileName = fr12.ReadLine
-                        act = fr12.ReadLine
+                        dbPath = reader.ReadLine
+                        dbFileName = reader.ReadLine
+                        act = reader.ReadLine
                     Catch ex As Exception
 
                     End Try
 
-                    fr12.Close()
+                    reader.Close()
                 End If
 
                 cnString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbPath & "\" & dbFileName & ";Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;Persist Security Info=False"
@@ -260,22 +258,22 @@ cont1:
                 Exit Sub
             End If
 
-            Dim cmd5 As New OleDb.OleDbDataAdapter("select * from confObtanoSql", cnString)
-            Dim dt5 As New DataSet
-            cmd5.Fill(dt5)
+            Dim da As New OleDbDataAdapter("select * from confObtanoSql", cnString)
+            Dim ds As New DataSet
+            da.Fill(ds)
             ' With no row in confObtanoSql, the "server" connection points back at the local
             ' Access file, so SA_Pages is read from there.
-            If dt5.Tables(0).Rows.Count = 0 Then
-                dt5.Dispose()
-                cmd5.Dispose()
+            If ds.Tables(0).Rows.Count = 0 Then
+                ds.Dispose()
+                da.Dispose()
                 cnSQLObtanoString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbPath & "\" & dbFileName & ";Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER;Persist Security Info=False"
             Else
                 ' Only the first row is used.
-                ServerName = dt5.Tables(0).Rows(0)("ServerName")
-                dbSqlName = dt5.Tables(0).Rows(0)("dbSqlName")
-                Uid = dt5.Tables(0).Rows(0)("Uid")
-                Pwd = dt5.Tables(0).Rows(0)("Pwd")
-                clientID = dt5.Tables(0).Rows(0)("clientID")
+                ServerName = ds.Tables(0).Rows(0)("ServerName")
+                dbSqlName = ds.Tables(0).Rows(0)("dbSqlName")
+                Uid = ds.Tables(0).Rows(0)("Uid")
+                Pwd = ds.Tables(0).Rows(0)("Pwd")
+                clientID = ds.Tables(0).Rows(0)("clientID")
 
                 ' An empty password selects Windows integrated authentication instead of Uid/Pwd.
                 If Pwd = "" Then
@@ -283,8 +281,8 @@ cont1:
                 Else
                     cnSQLObtanoString = "Provider=SQLOLEDB.1;Server=" & ServerName & ";Database=" & dbSqlName & "; Uid=" & Uid & "; Pwd=" & Pwd & ";"
                 End If
-                dt5.Dispose()
-                cmd5.Dispose()
+                ds.Dispose()
+                da.Dispose()
 
             End If
 
@@ -296,15 +294,15 @@ cont1:
     Sub getFilesFromServer()
         Try
             Dim selectUnsavedPages As String = "SELECT * FROM SA_Pages WHERE savedToMdb=0 AND clientID=" & clientID
-            Dim cmd As New OleDb.OleDbDataAdapter(selectUnsavedPages, cnSQLObtanoString)
-            Dim dtPages As New DataSet
-            cmd.Fill(dtPages)
-            If dtPages.Tables(0).Rows.Count = 0 Then
-                cmd.Dispose()
-                cmd.Dispose
+            Dim da As New OleDbDataAdapter(selectUnsavedPages, cnSQLObtanoString)
+            Dim dsPages As New DataSet
+            da.Fill(dsPages)
+            If dsPages.Tables(0).Rows.Count = 0 Then
+                dsPages.Dispose()
+                da.Dispose()
                 Exit Sub
             End If
-            Dim dt As DataTable = dtPages.Tables(0)
+            Dim dt As DataTable = dsPages.Tables(0)
             Dim i As Integer
             For i = 0 To dt.Rows.Count - 1
                 ' Resolving first collapses any ".." in the stored name before the containment
@@ -324,8 +322,8 @@ cont1:
                 Dim sql As String = "update SA_Pages set savedToMdb=1 where fileName='" & Replace(dt.Rows(i)("fileName").ToString, "'", "''") & "' AND clientID=" & clientID
                 ExecuteData(sql, cnSQLObtanoString)
             Next
-            cmd.Dispose()
-            cmd.Dispose()
+            dsPages.Dispose()
+            da.Dispose()
 
         Catch ex As Exception
             CMsgBox("התקלה הבאה אירעה" & vbNewLine & ex.Message)
