@@ -47,17 +47,17 @@ Public Class frmAddRecTwoF
 
             ' Uniqueness is checked on filed1 alone, compared as quoted text with single quotes
             ' doubled.
-            Dim cn2nd As New OleDbDataAdapter("SELECT * FROM " & tblName & " WHERE " & filed1 & "='" & Replace(f1.Text, "'", "''") & "'", cnString)
-            Dim ds2nd As New DataSet
+            Dim daFind As New OleDbDataAdapter("SELECT * FROM " & tblName & " WHERE " & filed1 & "='" & Replace(f1.Text, "'", "''") & "'", cnString)
+            Dim dsFind As New DataSet
 
-            cn2nd.Fill(ds2nd)
-            If (ds2nd.Tables(0).Rows.Count = 0) Then
-                ds2nd.Dispose()
-                cn2nd.Dispose()
+            daFind.Fill(dsFind)
+            If (dsFind.Tables(0).Rows.Count = 0) Then
+                dsFind.Dispose()
+                daFind.Dispose()
             Else
                 CMsgBox("רשומה כבר קיימת")
-                ds2nd.Dispose()
-                cn2nd.Dispose()
+                dsFind.Dispose()
+                daFind.Dispose()
                 f1.SelectAll()
                 f1.Focus()
 
@@ -71,35 +71,35 @@ Public Class frmAddRecTwoF
             Exit Sub
         End Try
         '==================================
-        Dim cn3rd As New OleDbConnection
-        Dim ds3rd As New DataSet
+        Dim cn As New OleDbConnection
+        Dim ds As New DataSet
 
-        cn3rd.ConnectionString = cnString
+        cn.ConnectionString = cnString
         Try
-            cn3rd.Open()
+            cn.Open()
 
             ' The whole table is loaded so OleDbCommandBuilder can derive the INSERT command from
             ' this SELECT. The builder must exist before da.Update runs.
             Dim strSQL As String = "SELECT * FROM " & tblName
-            Dim da As New OleDbDataAdapter(strSQL, cn3rd)
+            Dim da As New OleDbDataAdapter(strSQL, cn)
 
-            da.Fill(ds3rd, tblName)
+            da.Fill(ds, tblName)
             Dim cb As New OleDbCommandBuilder(da)
 
-            Dim nr As DataRow = ds3rd.Tables(tblName).NewRow
+            Dim nr As DataRow = ds.Tables(tblName).NewRow
 
             ' Both values are stored as text. Their length is capped by the text boxes: 20
             ' characters for f1 and 10 for f2.
             nr.Item(filed1) = f1.Text
             nr.Item(filed2) = f2.Text
 
-            ds3rd.Tables(tblName).Rows.Add(nr)
-            da.Update(ds3rd, tblName)
+            ds.Tables(tblName).Rows.Add(nr)
+            da.Update(ds, tblName)
         Catch ex As Exception
             CMsgBox("התקלה הבאה אירעה" & vbNewLine & ex.Message)
             Exit Sub
         Finally
-            cn3rd.Close()
+            cn.Close()
         End Try
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor

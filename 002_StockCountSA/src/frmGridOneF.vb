@@ -40,16 +40,16 @@ Friend Class frmGridOneF
             If sql = "" Then
                 sql = "SELECT * FROM " + tblName + " ORDER BY " + SortfiledName
             End If
-            Dim adpter1 = New OleDbDataAdapter(sql, cnString)
-            Dim SS1 = New DataSet
+            Dim da As New OleDbDataAdapter(sql, cnString)
+            Dim ds As New DataSet
 
-            adpter1.Fill(SS1)
-            Dim TT1 As DataTable = SS1.Tables(0)
-            Dim BS1 = New BindingSource()
-            BS1.DataSource = TT1
-            BindingNavigator1.BindingSource = BS1
+            da.Fill(ds)
+            Dim dt As DataTable = ds.Tables(0)
+            Dim bs As New BindingSource()
+            bs.DataSource = dt
+            BindingNavigator1.BindingSource = bs
             DataGridView1.AutoGenerateColumns = False
-            DataGridView1.DataSource = BS1
+            DataGridView1.DataSource = bs
             ' This replaces the designer's "descr" binding. With AutoGenerateColumns off, COL1 is
             ' the only column shown.
             DataGridView1.Columns("COL1").DataPropertyName = filedName

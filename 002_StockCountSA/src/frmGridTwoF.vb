@@ -36,9 +36,7 @@ Friend Class frmGridTwoF
     End Sub
 	
 	Private Sub frm_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-		Dim KeyCode As Short = (eventArgs.KeyCode And &HFFFF)
-		
-		Select Case KeyCode
+		Select Case eventArgs.KeyCode
 			Case System.Windows.Forms.Keys.Escape
                 y_n = ""
                 Me.DialogResult = Windows.Forms.DialogResult.No
@@ -83,12 +81,8 @@ Friend Class frmGridTwoF
     End Sub
 
 	Private Sub frm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-		Dim KeyAscii As Short = Asc(e.KeyChar)
-        KeyAscii = 0
         ' With KeyPreview on, every typed character is marked handled before any control gets it.
-        If KeyAscii = 0 Then
-            e.Handled = True
-        End If
+        e.Handled = True
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
@@ -99,29 +93,29 @@ Friend Class frmGridTwoF
                 DialogResult = Windows.Forms.DialogResult.Yes
                 Me.Close()
             ElseIf AutoNum Then
-                Dim frmAddRecOneF_loc As New frmAddRecOneF
-                frmAddRecOneF_loc.tblName = tblName
-                frmAddRecOneF_loc.txtVal.MaxLength = maxLen
-                frmAddRecOneF_loc.filedName = filedName
-                frmAddRecOneF_loc.ShowDialog()
+                Dim addrec As New frmAddRecOneF
+                addrec.tblName = tblName
+                addrec.txtVal.MaxLength = maxLen
+                addrec.filedName = filedName
+                addrec.ShowDialog()
                 Call subrefresh()
             Else
-                Dim frmAddRecTwoF_loc As New frmAddRecTwoF
-                frmAddRecTwoF_loc.Isnum = Isnum
-                frmAddRecTwoF_loc.tblName = tblName
-                frmAddRecTwoF_loc.filed1 = filedNum
-                frmAddRecTwoF_loc.filed2 = filedName
-                frmAddRecTwoF_loc.l1.Text = DataGridView1.Columns.Item("COL1").HeaderText
-                frmAddRecTwoF_loc.l2.Text = DataGridView1.Columns.Item("COL2").HeaderText
+                Dim addrec As New frmAddRecTwoF
+                addrec.Isnum = Isnum
+                addrec.tblName = tblName
+                addrec.filed1 = filedNum
+                addrec.filed2 = filedName
+                addrec.l1.Text = DataGridView1.Columns.Item("COL1").HeaderText
+                addrec.l2.Text = DataGridView1.Columns.Item("COL2").HeaderText
 
-                frmAddRecTwoF_loc.f2.MaxLength = maxLen
+                addrec.f2.MaxLength = maxLen
                 ' -1 means no code length was given, so 10 characters are allowed.
                 If maxlenF1 = -1 Then
-                    frmAddRecTwoF_loc.f1.MaxLength = 10
+                    addrec.f1.MaxLength = 10
                 Else
-                    frmAddRecTwoF_loc.f1.MaxLength = maxlenF1
+                    addrec.f1.MaxLength = maxlenF1
                 End If
-                frmAddRecTwoF_loc.ShowDialog()
+                addrec.ShowDialog()
                 Call subrefresh()
             End If
         Catch ex As System.Exception
@@ -136,17 +130,17 @@ Friend Class frmGridTwoF
             ' A double-click on a column header (row -1) chooses no row.
             If e.RowIndex < 0 Then Exit Sub
             If GridAction = CellDoubleClickAction.EditRec Then
-                Dim frmEditRec_loc As New frmEditRec
-                frmEditRec_loc.FrmCnString = FrmCnString
-                frmEditRec_loc.isNumName = Isnum
-                frmEditRec_loc.tblName = tblName
-                frmEditRec_loc.txtVal.MaxLength = maxLen
-                frmEditRec_loc.filedName = filedName
+                Dim edt As New frmEditRec
+                edt.FrmCnString = FrmCnString
+                edt.isNumName = Isnum
+                edt.tblName = tblName
+                edt.txtVal.MaxLength = maxLen
+                edt.filedName = filedName
                 ' COL1's DataPropertyName equals filedNum once subrefresh has run.
-                frmEditRec_loc.WHEREFiledName = DataGridView1.Columns.Item("COL1").DataPropertyName
-                frmEditRec_loc.orgStr = CStr(DataGridView1.CurrentRow.Cells("COL1").Value)
-                frmEditRec_loc.txtVal.Text = CStr(DataGridView1.CurrentRow.Cells("COL2").Value)
-                frmEditRec_loc.ShowDialog()
+                edt.WHEREFiledName = DataGridView1.Columns.Item("COL1").DataPropertyName
+                edt.orgStr = CStr(DataGridView1.CurrentRow.Cells("COL1").Value)
+                edt.txtVal.Text = CStr(DataGridView1.CurrentRow.Cells("COL2").Value)
+                edt.ShowDialog()
                 subrefresh()
             ElseIf GridAction = CellDoubleClickAction.GetRec Then
                 ' The caller reads the chosen code and description from getdet(0) and getdet(1)

@@ -3,7 +3,6 @@ Imports System.Data
 Imports System.IO
 Imports System.Text
 Imports System.Windows.Forms.Application
-Imports System.Drawing.Imaging
 
 Public Class frmSendToDropBox
 
@@ -29,16 +28,16 @@ Public Class frmSendToDropBox
             End If
             objWriter = New System.IO.StreamWriter(StartupPath & "\" & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
-            Dim cmd As New OleDbDataAdapter("select * from clock", cnString)
+            Dim da As New OleDbDataAdapter("select * from clock", cnString)
             Dim Dset As New DataSet
             Dim fld As String
             Dim i As Integer
-            cmd.Fill(Dset)
+            da.Fill(Dset)
             Dim sql As String = ""
             If Dset.Tables(0).Rows.Count = 0 Then
                 objWriter.WriteLine("[]")
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
             Else
                 objWriter.WriteLine("[")
                 For i = 0 To Dset.Tables(0).Rows.Count - 1
@@ -71,7 +70,7 @@ Public Class frmSendToDropBox
                     End If
                 Next
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
                 objWriter.WriteLine(sql)
                 objWriter.WriteLine("]")
             End If
@@ -99,16 +98,16 @@ Public Class frmSendToDropBox
             End If
             objWriter = New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
-            Dim cmd As New OleDbDataAdapter("select * from items", cnString)
+            Dim da As New OleDbDataAdapter("select * from items", cnString)
             Dim Dset As New DataSet
             Dim fld As String
             Dim i As Integer
-            cmd.Fill(Dset)
+            da.Fill(Dset)
             Dim sql As String = ""
             If Dset.Tables(0).Rows.Count = 0 Then
                 objWriter.WriteLine("[]")
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
             Else
                 objWriter.WriteLine("[")
                 For i = 0 To Dset.Tables(0).Rows.Count - 1
@@ -146,7 +145,7 @@ Public Class frmSendToDropBox
                     End If
                 Next
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
                 objWriter.WriteLine(sql)
                 objWriter.WriteLine("]")
             End If
@@ -172,23 +171,23 @@ Public Class frmSendToDropBox
             End If
             objWriter = New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
-            Dim cmd As New OleDbDataAdapter("select * from employees", cnString)
+            Dim da As New OleDbDataAdapter("select * from employees", cnString)
             Dim Dset As New DataSet
             Dim fld As String  'strings
             Dim i As Integer  'counters
-            cmd.Fill(Dset)
+            da.Fill(Dset)
             Dim sql As String = ""
             If Dset.Tables(0).Rows.Count = 0 Then
                 objWriter.WriteLine("[]")
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
             Else
                 objWriter.WriteLine("[")
                 For i = 0 To Dset.Tables(0).Rows.Count - 1
                     cnt = cnt + 1
                     fld = ""
 
-                    fld = fld & """name"":" & """" & Replace(Replace(Dset.Tables(0).Rows(i)("employeeName").ToString, "\", ""), """", "\""") & """" & ""
+                    fld = fld & """name"":" & """" & Replace(Replace(Dset.Tables(0).Rows(i)("employeeName").ToString, "\", ""), """", "\""") & """"
 
                     If cnt > 1 Then
                         sql = sql & ","
@@ -200,7 +199,7 @@ Public Class frmSendToDropBox
                     End If
                 Next
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
                 objWriter.WriteLine(sql)
                 objWriter.WriteLine("]")
             End If
@@ -226,16 +225,16 @@ Public Class frmSendToDropBox
             End If
             objWriter = New System.IO.StreamWriter(StartupPath & "\" & sPath & fileName, False, System.Text.Encoding.UTF8)
             Dim cnt As Long = 0
-            Dim cmd As New OleDbDataAdapter("select * from itur", cnString)
+            Dim da As New OleDbDataAdapter("select * from itur", cnString)
             Dim Dset As New DataSet
             Dim fld As String  'strings
             Dim i As Integer  'counters
-            cmd.Fill(Dset)
+            da.Fill(Dset)
             Dim sql As String = ""
             If Dset.Tables(0).Rows.Count = 0 Then
                 objWriter.WriteLine("[]")
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
             Else
                 objWriter.WriteLine("[")
                 For i = 0 To Dset.Tables(0).Rows.Count - 1
@@ -257,7 +256,7 @@ Public Class frmSendToDropBox
                     End If
                 Next
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
                 objWriter.WriteLine(sql)
                 objWriter.WriteLine("]")
             End If
@@ -291,9 +290,9 @@ Public Class frmSendToDropBox
             End If
             If cnt < 0 Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
-            Dim cmd As New OleDbDataAdapter("select * from ptList", cnString)
+            Dim da As New OleDbDataAdapter("select * from ptList", cnString)
             Dim Dset As New DataSet
-            cmd.Fill(Dset)
+            da.Fill(Dset)
             Dim i As Integer = 0
             ' An empty ptList means a single target. i is set to 1 so the summary reports one
             ' terminal, and the file goes to the DropBoxPath root instead of a numbered subfolder.
@@ -306,7 +305,7 @@ Public Class frmSendToDropBox
                     ' fileName is relative and resolves against the adb working directory set
                     ' below.
                     pInfo.Arguments = "/c adb push " & fileName & " " & terminalPath & "DCIM/OBTANO/IN"
-                    pInfo.WorkingDirectory = "" & Application.StartupPath & "\adb\"
+                    pInfo.WorkingDirectory = Application.StartupPath & "\adb\"
                     pInfo.CreateNoWindow = True
                     pInfo.UseShellExecute = False
                     pInfo.RedirectStandardOutput = True
@@ -347,7 +346,7 @@ Public Class frmSendToDropBox
                     File.Copy(StartupPath & "\" & fileName, DropBoxPath & "\" & fileName)
                 End If
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
             Else
                 Dim j As Integer
                 Dim num As String = ""
@@ -362,7 +361,7 @@ Public Class frmSendToDropBox
                         ' num is not part of this command, so each row pushes the same file to the
                         ' same terminalPath.
                         pInfo.Arguments = "/c adb push " & fileName & " " & terminalPath & "DCIM/OBTANO/IN"
-                        pInfo.WorkingDirectory = "" & Application.StartupPath & "\adb\"
+                        pInfo.WorkingDirectory = Application.StartupPath & "\adb\"
                         pInfo.CreateNoWindow = True
                         pInfo.UseShellExecute = False
                         pInfo.RedirectStandardOutput = True
@@ -405,7 +404,7 @@ Public Class frmSendToDropBox
                     i = i + 1
                 Next
                 Dset.Dispose()
-                cmd.Dispose()
+                da.Dispose()
             End If
             ' Without adb, the local file is moved into gb with a u prefix, so StartupPath keeps
             ' no copy after sending. With adb, the file stays in adb\ and is archived by the next
