@@ -1,6 +1,4 @@
 Imports System
-Imports System.Drawing.Printing
-Imports System.Management
 Imports System.IO
 Imports Microsoft.VisualBasic
 Imports System.Net

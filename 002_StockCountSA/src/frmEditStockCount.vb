@@ -29,7 +29,7 @@ Public Class frmEditStockCount
 
             If myds.Tables(0).Rows.Count = 0 Then
                 CMsgBox("תקלה באיתור רשומה")
-                adpt.Dispose()
+                myds.Dispose()
                 adpt.Dispose()
                 Exit Sub
             End If
@@ -61,7 +61,7 @@ Public Class frmEditStockCount
 
             End With
 
-            adpt.Dispose()
+            myds.Dispose()
             adpt.Dispose()
 
         Catch ex As Exception
@@ -137,9 +137,6 @@ Public Class frmEditStockCount
     ''' digit after "123456" is rejected.
     ''' </summary>
     Private Sub numdouble_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles qty.KeyPress, packages.KeyPress, packageQty.KeyPress
-        Dim asci As Integer
-        asci = Asc(e.KeyChar)
-
         If Asc(e.KeyChar) = Keys.Back Then
         ElseIf Asc(e.KeyChar) = Keys.Return Then
             SendKeys.Send("{TAB}")

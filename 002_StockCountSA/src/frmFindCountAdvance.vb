@@ -102,7 +102,7 @@ Public Class frmFindCountAdvance
         ListBox2.Items.Add(getdet(2))
         txtLocation.Text = ""
     End Sub
-    Private Sub LocationName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLocation.KeyPress, txtLocation.KeyPress
+    Private Sub txtLocation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLocation.KeyPress
         If Asc(e.KeyChar) = 13 Then Call cmdAddLoc_Click(Me, e)
     End Sub
     Private Sub cmdAddSub_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddSubLoc.Click

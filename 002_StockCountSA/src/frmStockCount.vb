@@ -74,7 +74,7 @@ Friend Class frmStockCount
             PanelWait.Visible = False
             DataGridView1.Visible = True
             sumQtyPrice()
-            lblSumQty.Text = "סה""כ משקל " & Format(CDbl(sumQty), "#,#0.00")
+            lblSumQty.Text = "סה""כ משקל " & Format(sumQty, "#,#0.00")
         Catch ex As Exception
             lastSqlStr = ""
             PanelWait.Visible = False
@@ -155,7 +155,7 @@ Friend Class frmStockCount
                 If crrRowIndex < DataGridView1.Rows.Count Then DataGridView1.CurrentCell = DataGridView1.Rows(crrRowIndex).Cells(1)
             End If
             sumQtyPrice()
-            lblSumQty.Text = "סה""כ כמות " & Format(CDbl(sumQty), "#,#0.00")
+            lblSumQty.Text = "סה""כ כמות " & Format(sumQty, "#,#0.00")
         Catch ex As Exception
             Me.Cursor = Cursors.Default
         End Try
@@ -168,7 +168,7 @@ Friend Class frmStockCount
                 BindingNavigator1.BindingSource.Filter = getdet(0)
                 If getdet(1) = "" Then l1.Text = OrgLblHead & " - חתך" Else l1.Text = OrgLblHead & " - " & getdet(1)
                 sumQtyPrice()
-                lblSumQty.Text = "סה""כ כמות " & Format(CDbl(sumQty), "#,#0.00")
+                lblSumQty.Text = "סה""כ כמות " & Format(sumQty, "#,#0.00")
             End If
         Catch ex As Exception
             Me.Cursor = Cursors.Default
