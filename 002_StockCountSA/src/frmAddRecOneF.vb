@@ -94,14 +94,14 @@ Friend Class frmAddRecOneF
 	''' </summary>
 	Private Sub txtVal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtVal.KeyPress
 		Dim KeyAscii As Integer = Asc(e.KeyChar)
-		If KeyAscii = 8 Then
+		If KeyAscii = Keys.Back Then
 			'--- backspace
-		ElseIf KeyAscii = 13 Then 
+		ElseIf KeyAscii = Keys.Return Then 
 			e.Handled = True
 			SendKeys.Send("{TAB}")
 		End If
 		'--- מספרים שלמים
-		If Isnum And ((KeyAscii < Asc("0") Or KeyAscii > Asc("9")) And KeyAscii >= 32) Then e.Handled = True
+		If Isnum And ((KeyAscii < Asc("0") Or KeyAscii > Asc("9")) And KeyAscii >= Keys.Space) Then e.Handled = True
     End Sub
 	
 	Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

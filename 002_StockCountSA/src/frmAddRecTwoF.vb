@@ -116,7 +116,7 @@ Public Class frmAddRecTwoF
     ''' </summary>
     Private Sub f1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles f1.KeyPress
         Dim KeyAscii As Integer = VB.Asc(e.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Return Then
             f2.Focus()
             e.Handled = True
         End If
@@ -124,7 +124,7 @@ Public Class frmAddRecTwoF
 
     Private Sub f2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles f2.KeyPress
         Dim KeyAscii As Integer = VB.Asc(e.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = Keys.Return Then
             cmdOk.Focus()
             e.Handled = True
         End If

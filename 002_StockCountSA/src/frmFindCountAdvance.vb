@@ -45,7 +45,7 @@ Public Class frmFindCountAdvance
     End Sub
     Private Sub barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles barcode.KeyPress
         ' Enter adds the typed barcode as a filter, the same as the plus button.
-        If Asc(e.KeyChar) = 13 Then Call cmdAddBarcode_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Return Then Call cmdAddBarcode_Click(Me, e)
     End Sub
 
     Private Sub cmdAddName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddName.Click
@@ -57,7 +57,7 @@ Public Class frmFindCountAdvance
         MakatName.Text = ""
     End Sub
     Private Sub MakatName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MakatName.KeyPress
-        If Asc(e.KeyChar) = 13 Then Call cmdAddName_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Return Then Call cmdAddName_Click(Me, e)
     End Sub
 
     Private Sub cmdAddMakat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddMakat.Click
@@ -69,7 +69,7 @@ Public Class frmFindCountAdvance
         makat.Text = ""
     End Sub
     Private Sub makat_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles makat.KeyPress
-        If Asc(e.KeyChar) = 13 Then Call cmdAddMakat_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Return Then Call cmdAddMakat_Click(Me, e)
     End Sub
 
 
@@ -86,12 +86,12 @@ Public Class frmFindCountAdvance
     End Sub
 
     Private Sub PageNum_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PageNum.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Return Then
             Call cmdAddPageNum_Click(Me, e)
         End If
         ' Blocks printable non-digits, while control characters below 32, such as Backspace, still
         ' pass.
-        If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) And Asc(e.KeyChar) >= 32 Then e.Handled = True
+        If (Asc(e.KeyChar) < Asc("0") Or Asc(e.KeyChar) > Asc("9")) And Asc(e.KeyChar) >= Keys.Space Then e.Handled = True
     End Sub
 
     Private Sub cmdAddLoc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddLoc.Click
@@ -103,7 +103,7 @@ Public Class frmFindCountAdvance
         txtLocation.Text = ""
     End Sub
     Private Sub txtLocation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLocation.KeyPress
-        If Asc(e.KeyChar) = 13 Then Call cmdAddLoc_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Return Then Call cmdAddLoc_Click(Me, e)
     End Sub
     Private Sub cmdAddSub_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddSubLoc.Click
         If SubLocation.Text = "" Then Exit Sub
@@ -114,7 +114,7 @@ Public Class frmFindCountAdvance
         SubLocation.Text = ""
     End Sub
     Private Sub SubLocation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SubLocation.KeyPress
-        If Asc(e.KeyChar) = 13 Then Call cmdAddSub_Click(Me, e)
+        If Asc(e.KeyChar) = Keys.Return Then Call cmdAddSub_Click(Me, e)
     End Sub
 
 

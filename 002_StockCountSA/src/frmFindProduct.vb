@@ -31,7 +31,7 @@ Public Class frmFindProduct
     End Sub
 
     Private Sub Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles barcode.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Return Then
             e.Handled = True
             ' Clear the other fields so this field's filter is the one built, since cmdOk_Click
             ' checks barcode first.
@@ -40,13 +40,13 @@ Public Class frmFindProduct
             cmdOk_Click(Me, e)
         End If
         ' Only digits and control keys such as Backspace reach the box.
-        If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) And Asc(e.KeyChar) >= 32 Then
+        If (Asc(e.KeyChar) < Asc("0") Or Asc(e.KeyChar) > Asc("9")) And Asc(e.KeyChar) >= Keys.Space Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub pName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pName.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Return Then
             e.Handled = True
             barcode.Text = ""
             makat.Text = ""
@@ -55,7 +55,7 @@ Public Class frmFindProduct
     End Sub
 
     Private Sub makat_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles makat.KeyPress
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Return Then
             e.Handled = True
             barcode.Text = ""
             pName.Text = ""
