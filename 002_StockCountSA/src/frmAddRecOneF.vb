@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Data.OleDb
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Adds one value to column filedName of table tblName. The caller sets tblName, filedName and
 ''' Isnum before showing the dialog.
