@@ -43,11 +43,10 @@ Module Share_Module
             If TempCnString = "" Then
                 TempCnString = Share_Module.cnString
             End If
-            cn = New OleDbConnection(TempCnString)
+            cn.ConnectionString = TempCnString
             cn.Open()
             Dim cmd As New OleDbCommand(STR, cn)
             cmd.ExecuteNonQuery()
-            cn.Close()
             ExecuteData = True
         Catch ex As Exception
             ExecuteData = False
