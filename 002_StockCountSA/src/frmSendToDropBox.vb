@@ -121,10 +121,10 @@ Public Class frmSendToDropBox
                     fld = fld & """pName"":" & """" & Replace(Replace(Dset.Tables(0).Rows(i)("name").ToString, "\", ""), """", "") & ""","
                     ' The numeric fields are written without quotes, through Val, so an empty value
                     ' goes out as 0.
-                    fld = fld & """costPrice"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("cost_price").ToString), "\", ""), """", "") & ","
-                    fld = fld & """sellPrice"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("price").ToString), "\", ""), """", "") & ","
-                    fld = fld & """unitQty"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("UnitQty").ToString), "\", ""), """", "") & ","
-                    fld = fld & """unitPrice"":" & Replace(Replace(Val(Dset.Tables(0).Rows(i)("UnitPrice").ToString), "\", ""), """", "") & ","
+                    fld = fld & """costPrice"":" & Val(Dset.Tables(0).Rows(i)("cost_price").ToString) & ","
+                    fld = fld & """sellPrice"":" & Val(Dset.Tables(0).Rows(i)("price").ToString) & ","
+                    fld = fld & """unitQty"":" & Val(Dset.Tables(0).Rows(i)("UnitQty").ToString) & ","
+                    fld = fld & """unitPrice"":" & Val(Dset.Tables(0).Rows(i)("UnitPrice").ToString) & ","
                     fld = fld & """productID"":" & cnt & ","
                     ' CBool throws on a DBNull value, which sends the whole export to the Catch.
                     ' The flag goes out as the string "1" or "0", not as a JSON boolean.
