@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 ''' empty FrmCnString means cnString.
 ''' </summary>
 Friend Class frmEditRec
-    Public IsnumNUM As Boolean = True
+    Public IsnumNUM As Boolean
     Public isNumName As Boolean = True
     Public tblName As String
     Public filedName As String

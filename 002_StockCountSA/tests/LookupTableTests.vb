@@ -109,12 +109,13 @@ Public Class LookupTableTests
                                             g.cmdAdd.PerformClick()
                                             g.cmdAdd.PerformClick()
                                             DoubleClick(g.DataGridView1, 0)
+                                            DoubleClick(g.DataGridView1, 1)
                                             rows = GridValues(g.DataGridView1, "COL2")
                                             g.cmdFilter.PerformClick()
                                             filtered = GridValues(g.DataGridView1, "COL1")
                                             g.cmdUp.PerformClick()
                                         End Sub)
-        For Each code As String In {"C1", "C1", ""}
+        For Each code As String In {"202", "202", ""}
             dialogs.Answer(Of frmAddRecTwoF)(Sub(a)
                                                   a.f1.Text = code
                                                   a.f2.Text = "Cold's room"
@@ -122,6 +123,7 @@ Public Class LookupTableTests
                                                   If a.Visible Then a.cmdCancel.PerformClick()
                                               End Sub)
         Next
+        EditTo("Deep freeze")
         EditTo("Freezer south")
         dialogs.Answer(Of frmInputBox)(Sub(b)
                                             b.Text1.Text = "freezer"
@@ -129,8 +131,8 @@ Public Class LookupTableTests
                                         End Sub)
         dialogs.Run(Sub() MainForm.mnuLocations.PerformClick())
         Assert.Equal({"flash: הנתונים נשמרו", "דוגמה: רשומה כבר קיימת", "דוגמה: חסר נתון"}, dialogs.Messages)
-        Assert.Equal({"Freezer south", "Freezer north", "Cold's room"}, rows)
+        Assert.Equal({"Deep freeze", "Freezer south", "Freezer north"}, rows)
         Assert.Equal({"A1", "B1"}, filtered)
-        Assert.Equal({"A1:Freezer south", "B1:Freezer north", "C1:Cold's room"}, Column("SELECT iturnum || ':' || iturname FROM itur ORDER BY iturnum"))
+        Assert.Equal({"202:Deep freeze", "A1:Freezer south", "B1:Freezer north"}, Column("SELECT iturnum || ':' || iturname FROM itur ORDER BY iturnum"))
     End Sub
 End Class
