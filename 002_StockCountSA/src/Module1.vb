@@ -521,6 +521,7 @@ cont1:
             newForm.databind()
 
             newForm.ShowDialog()
+            newForm.Dispose()
 
         Catch ex As Exception
             CMsgBox("התקלה הבאה אירעה" & vbNewLine & ex.Message)

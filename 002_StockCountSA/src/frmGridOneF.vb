@@ -70,6 +70,7 @@ Friend Class frmGridOneF
             addrec.filedName = filedName
             addrec.txtVal.MaxLength = maxLen
             addrec.ShowDialog()
+            addrec.Dispose()
             ' Refreshes even if the dialog added nothing. The new BindingSource puts the position
             ' back on the first row.
             subrefresh()
@@ -92,6 +93,7 @@ Friend Class frmGridOneF
                 edt.orgStr = CStr(DataGridView1.CurrentRow.Cells("COL1").Value)
                 edt.txtVal.Text = CStr(DataGridView1.CurrentRow.Cells("COL1").Value)
                 edt.ShowDialog()
+                edt.Dispose()
                 subrefresh()
             ElseIf GridAction = Share_Module.CellDoubleClickAction.GetRec Then
                 ' GetRec hands the value back through y_n, getdet(0) and DialogResult.Yes.

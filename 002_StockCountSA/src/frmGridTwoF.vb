@@ -98,6 +98,7 @@ Friend Class frmGridTwoF
                 addrec.txtVal.MaxLength = maxLen
                 addrec.filedName = filedName
                 addrec.ShowDialog()
+                addrec.Dispose()
                 Call subrefresh()
             Else
                 Dim addrec As New frmAddRecTwoF
@@ -116,6 +117,7 @@ Friend Class frmGridTwoF
                     addrec.f1.MaxLength = maxlenF1
                 End If
                 addrec.ShowDialog()
+                addrec.Dispose()
                 Call subrefresh()
             End If
         Catch ex As System.Exception
@@ -141,6 +143,7 @@ Friend Class frmGridTwoF
                 edt.orgStr = CStr(DataGridView1.CurrentRow.Cells("COL1").Value)
                 edt.txtVal.Text = CStr(DataGridView1.CurrentRow.Cells("COL2").Value)
                 edt.ShowDialog()
+                edt.Dispose()
                 subrefresh()
             ElseIf GridAction = CellDoubleClickAction.GetRec Then
                 ' The caller reads the chosen code and description from getdet(0) and getdet(1)
@@ -176,6 +179,7 @@ Friend Class frmGridTwoF
                 expression = filedName & " like '%" & Replace(y_n, "'", "''") & "%'"
                 BindingNavigator1.BindingSource.Filter = expression
             End If
+            frminputbox.Dispose()
 
         Catch ex As System.Exception
             Me.Cursor = Cursors.Default

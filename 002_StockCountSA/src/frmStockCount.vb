@@ -164,6 +164,7 @@ Friend Class frmStockCount
         Try
             Dim myfrm As New frmFindProduct
             y_n = "" : myfrm.ShowDialog()
+            myfrm.Dispose()
             If y_n = "yes" Then
                 BindingNavigator1.BindingSource.Filter = getdet(0)
                 If getdet(1) = "" Then l1.Text = OrgLblHead & " - חתך" Else l1.Text = OrgLblHead & " - " & getdet(1)
@@ -187,6 +188,7 @@ Friend Class frmStockCount
             Me.Close()
             Dim myfrm As New frmFindCountAdvance
             y_n = "" : myfrm.ShowDialog()
+            myfrm.Dispose()
             If y_n = "yes" Then
                 SeeStockCountFrm("SELECT * FROM SeeSfira WHERE " & getdet(0), "ספירת מלאי - חתך", False, "")
             End If
